@@ -18,7 +18,8 @@ Friend Class frmImgProperties
             AddHandler loc.ConfigurationError, Sub(errSource As String, errDesc As String)
                                                    RaiseEvent ConfigurationError(errSource, errDesc)
                                                End Sub
-            loc.ApplyLanguage(LanguageFile, Me)
+            ' Applied on Load, once the caller has had the chance to handle ConfigurationError.
+            AddHandler Load, Sub() loc.ApplyLanguage(LanguageFile, Me)
         End If
 
     End Sub

@@ -18,7 +18,8 @@ Friend Class frmTableProperties
                 RaiseEvent ConfigurationError(errSource, errDesc)
             End Sub
 
-            Localizer.ApplyLanguage(LanguageFile, Me)
+            ' Applied on Load, once the caller has had the chance to handle ConfigurationError.
+            AddHandler Load, Sub() Localizer.ApplyLanguage(LanguageFile, Me)
         End If
     End Sub
 
