@@ -1,3 +1,6 @@
+' Windows Forms under Mono takes one test at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class ResourceTests
     <Fact>
     Public Sub EveryResourceBitmapLoadsAndTheTableDialogOpens()
