@@ -47,8 +47,8 @@ Friend Module basHTMLFormat
                         Call htmPutline(htmFormatSource, sLine, nPrefix, IndentDoubleLine)
                     Else
                         ' Depth drops before the closing tag is written, so it lines up with its
-                        ' opening tag.
-                        nPrefix = nPrefix - IndentSize
+                        ' opening tag; a closing tag with no opening one stays at depth zero.
+                        nPrefix = Math.Max(nPrefix - IndentSize, 0)
                         Call htmPutline(htmFormatSource, sLine, nPrefix, False)
                         sLine = sLine & sNext
                         Call htmPutline(htmFormatSource, sLine, nPrefix, False)
@@ -83,14 +83,14 @@ Friend Module basHTMLFormat
         On Error Resume Next
         ' Lines holding only indent characters, or those plus a line break, are dropped.
         Dim s As String = Replace(sLine, sPrefix, Nothing)
-        If s <> vbCrLf And Len(s) > 0 Then
+        If s <> vbCrLf And s <> vbLf And Len(s) > 0 Then
             If DoubleLine Then
                 sText = sText & vbCrLf & sLine
             Else
                 sText = sText & sLine
             End If
-            ' Source line breaks stay in sLine, so a second break is not added.
-            If Right(sLine, 2) <> vbCrLf Then
+            ' Source line breaks (CRLF or LF) stay in sLine, so a second break is not added.
+            If Right(sLine, 1) <> vbLf Then
                 sText = sText & vbCrLf
             End If
         End If
@@ -112,6 +112,12 @@ Friend Module basHTMLFormat
         Else
             'Regular HTML Werk
             lPos = InStr(lStart, sHTMText, ">")
+            If lPos = 0 Then
+                ' A "<" with no later ">" is plain text, under a tag that neither list holds.
+                sElement = "<"
+                sTag = "<>"
+                Exit Sub
+            End If
             ' For "<TD class=x>" at 1, lPos is 12, giving "TD class=x" and tag "<TD>".
             sElement = Mid(sHTMText, lStart + 1, CInt(lPos - lStart - 1))
             lStart = CInt(lPos)

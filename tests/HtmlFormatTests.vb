@@ -23,4 +23,12 @@ Public Class HtmlFormatTests
         Assert.Equal({"<DIV>", vbTab & "<!-- note -->", vbTab & "<P>", vbTab & vbTab & "x", vbTab & "</P>", "</DIV>"},
                      box.Text.TrimEnd(vbLf).Split(vbLf))
     End Sub
+
+    <Fact>
+    Public Sub UnbalancedMarkupIsLaidOutOnce()
+        ' A closing tag with no opening one, then a "<" with no ">" after it.
+        Dim format = Threading.Tasks.Task.Run(Function() Solbevex.htmFormatSource("x</DIV>a < b"))
+        Assert.True(format.Wait(10000), "htmFormatSource did not return")
+        Assert.Equal({"x", "</DIV>", "a < b"}, Shown(format.Result).Text.TrimEnd(vbLf).Split(vbLf))
+    End Sub
 End Class
