@@ -31,12 +31,14 @@ Module Program
         table.width = "80%"
         table.border = "1"
         table.cellPadding = "4"
+        table.style.cssText = "margin: 4px"
         Dim editTable As New Solbevex.frmTableProperties(languageFile)
         AddHandler editTable.ConfigurationError, AddressOf PrintError
         editTable.TableObject = table
         editTable.ShowDialog()
         Console.WriteLine("Edited table" & If(editTable.UserCancelled, " (cancelled):", ":"))
         PrintAttributes(table, "ID", "width", "cellSpacing", "cellPadding", "border", "bordercolor", "bgcolor")
+        Console.WriteLine("  style=" & table.style.cssText)
 
         ' 3. An image of the document.
         Dim img As Object = New DocumentElement("IMG")

@@ -368,6 +368,11 @@ Friend Class frmTableProperties
             ' The table object is late bound, so these attribute calls are resolved at run time.
             txtTableID.Text = m_TableObject.getattribute("ID")
             txtTableWidth.Text = m_TableObject.getattribute("width")
+            ' A percentage shows its unit in the units box, as for a new table.
+            If txtTableWidth.Text.EndsWith("%") Then
+                txtTableWidth.Text = txtTableWidth.Text.TrimEnd("%"c)
+                cboTableWidthUnits.SelectedItem = "%"
+            End If
             txtTableCellSpacing.Text = m_TableObject.getattribute("cellSpacing")
             txtTableCellPadding.Text = m_TableObject.getattribute("cellPadding")
             txtTableBorderWidth.Text = m_TableObject.getattribute("border")
@@ -379,6 +384,7 @@ Friend Class frmTableProperties
             If txtTableBackgroundColor.Text <> Nothing Then
                 cmdBackColor.Tag = System.Drawing.Color.FromName(txtTableBackgroundColor.Text)
             End If
+            txtTableCSSRules.Text = m_TableObject.style.cssText
             ' Row and column counts only apply to a new table. Editing never changes the cells of
             ' an existing one.
             nupTableCols.Enabled = False
@@ -459,7 +465,7 @@ Friend Class frmTableProperties
         ' In edit mode an empty field removes the attribute instead of setting it to an empty
         ' value.
         If txtTableWidth.Text <> Nothing Then
-            m_TableObject.width = txtTableWidth.Text
+            m_TableObject.width = txtTableWidth.Text & cboTableWidthUnits.Text
         Else
             m_TableObject.removeattribute("width")
         End If
@@ -488,6 +494,7 @@ Friend Class frmTableProperties
         Else
             m_TableObject.removeattribute("bgcolor")
         End If
+        m_TableObject.style.cssText = txtTableCSSRules.Text
     End Sub
 
     Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox1.Enter

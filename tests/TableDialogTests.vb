@@ -46,20 +46,26 @@ Public Class TableDialogTests
         table.width = "50%"
         table.border = "2"
         table.bgcolor = "#00FF00"
+        table.style.cssText = "color: red"
         Using f As New Solbevex.frmTableProperties("")
             f.TableObject = table
-            Assert.Equal("50%", f.txtTableWidth.Text)
+            Assert.Equal("50", f.txtTableWidth.Text)
+            Assert.Equal("%", f.cboTableWidthUnits.Text)
+            Assert.Equal("color: red", f.txtTableCSSRules.Text)
             Assert.Equal("2", f.txtTableBorderWidth.Text)
             Assert.Equal("", f.txtTableCellPadding.Text)
             Assert.False(f.nupTableRows.Enabled)
             Assert.False(f.nupTableCols.Enabled)
             f.txtTableWidth.Text = "300"
+            f.cboTableWidthUnits.SelectedItem = "%"
+            f.txtTableCSSRules.Text = "margin: 4px"
             f.txtTableBorderWidth.Text = ""
             f.txtTableCellPadding.Text = "4"
             ShowAndPress(f, f.cmdOK)
             Assert.Null(f.TableHTML)
         End Using
-        Assert.Equal("300", table.getattribute("width"))
+        Assert.Equal("300%", table.getattribute("width"))
+        Assert.Equal("margin: 4px", table.style.cssText)
         Assert.Null(table.getattribute("border"))
         Assert.Equal("4", table.getattribute("cellPadding"))
         Assert.Equal("#00FF00", table.getattribute("bgcolor"))
