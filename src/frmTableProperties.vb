@@ -494,6 +494,7 @@ Friend Class frmTableProperties
         Else
             m_TableObject.removeattribute("bgcolor")
         End If
+        ' The style rules are written whole, so an empty field clears them.
         m_TableObject.style.cssText = txtTableCSSRules.Text
     End Sub
 
