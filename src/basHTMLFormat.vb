@@ -73,9 +73,7 @@ Friend Module basHTMLFormat
         End While
         Call htmPutline(htmFormatSource, sLine, nPrefix, False)
 
-        Dim Clor As New CodeColor
-        htmFormatSource = Clor.Process(htmFormatSource)
-        Clor = Nothing
+        htmFormatSource = New CodeColor().Process(htmFormatSource)
 
     End Function
 
